@@ -438,8 +438,8 @@ Partial Friend Class Match
                     VAR_GLOB.Punti_blu = VAR_GLOB.Punti_blu + 1
                     VAR_GLOB.PTRCBlu = VAR_GLOB.PTRCBlu + 1
                 End If
-                CalcolaBluRosso()
             End If
+            CalcolaBluRosso()
             Label27.Text = VAR_GLOB.PTRCBlu
             NumericUpDown1.Value = CStr(VAR_GLOB.Punti_blu)
             MScr.Label6.Text = VAR_GLOB.Punti_blu
@@ -536,6 +536,28 @@ Partial Friend Class Match
         TimerUdG_OK.Enabled = False
         VAR_GLOB.TempoValido = False
         TempoEvento("Pausa")
+    End Sub
+
+    Private Sub Command1_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Command1.Click
+        Me.Close()
+    End Sub
+
+    Private Sub Command6_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Command6.Click
+        Inizio_round()
+    End Sub
+
+    Private Sub Command11_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Command11.Click
+        Fine_match()
+    End Sub
+
+    Private Sub Command12_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Command12.Click
+        Fine_round()
+    End Sub
+
+    Private Sub BT_newMatch_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles BT_newMatch.Click
+        VAR_GLOB.GoldenPoint = False
+        NumericUpDown7.Value = NumericUpDown7.Value + 1
+        azzera()
     End Sub
 
 End Class

@@ -78,7 +78,7 @@ Partial Class Match
         Arbitri(3) = TextBox3.Text
         Arbitri(4) = TextBox4.Text
         Note = TextBox11.Text
-        Categoria = TextBox10.Text
+        Categoria = TextBox9.Text
         Vincitore = TextBox10.Text
         ' Each WriteAllText call with True opens the log, appends one line and closes it, creating
         ' the file if it is missing. A failure partway leaves a partial report in the log.

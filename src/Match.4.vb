@@ -655,5 +655,34 @@ Partial Class Match
 
 #End Region
 
+    Private Sub Command2_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Command2.Click
+        Stop_time()
+    End Sub
+
+    Private Sub Command3_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Command3.Click
+        Start_time()
+    End Sub
+
+    Private Sub Command4_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Command4.Click
+        VAR_GLOB.minuti = 0 : VAR_GLOB.secondi = 0 : VAR_GLOB.decimi = 0
+    End Sub
+
+    Private Sub Command18_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Command18.Click
+        Timer4.Enabled = True
+    End Sub
+
+    Private Sub Command20_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Command20.Click
+        Timer4.Enabled = False
+    End Sub
+
+    Private Sub Command19_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Command19.Click
+        Label8.Text = "0"
+        Label31.Visible = False
+    End Sub
+
+    Private Sub Command14_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Command14.Click
+        VAR_GLOB.secondi_pausa = 0
+        Label19.Text = "0"
+    End Sub
 
 End Class

@@ -302,53 +302,53 @@ Partial Friend Class Match
 		Me.Timer9.Enabled = False
 	End Sub
 
-	Private Sub NumericUpDown7_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+	Private Sub NumericUpDown7_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles NumericUpDown7.ValueChanged
 		Nincontro = NumericUpDown7.Value
 		MScr.Label20.Text = Nincontro
 	End Sub
 
-	Private Sub NumericUpDown8_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+	Private Sub NumericUpDown8_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles NumericUpDown8.ValueChanged
 		round = NumericUpDown8.Value
 	End Sub
 
-	Private Sub NumericUpDown3_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+	Private Sub NumericUpDown3_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles NumericUpDown3.ValueChanged
 		VariaBlu(2, NumericUpDown3.Value)
 	End Sub
 
-	Private Sub NumericUpDown4_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+	Private Sub NumericUpDown4_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles NumericUpDown4.ValueChanged
 		VariaRosso(0, NumericUpDown4.Value)
 	End Sub
 
-	Private Sub NumericUpDown5_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+	Private Sub NumericUpDown5_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles NumericUpDown5.ValueChanged
 		VariaRosso(1, NumericUpDown5.Value)
 	End Sub
 
-	Private Sub NumericUpDown1_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+	Private Sub NumericUpDown1_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles NumericUpDown1.ValueChanged
 		VariaBlu(0, NumericUpDown1.Value)
 	End Sub
 
-	Private Sub NumericUpDown2_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+	Private Sub NumericUpDown2_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles NumericUpDown2.ValueChanged
 		VariaBlu(1, NumericUpDown2.Value)
 	End Sub
 
-	Private Sub NumericUpDown6_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+	Private Sub NumericUpDown6_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles NumericUpDown6.ValueChanged
 		VariaRosso(2, NumericUpDown6.Value)
 	End Sub
 
-	Private Sub TextBox7_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+	Private Sub TextBox7_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TextBox7.TextChanged
 		MScr.Label4.Text = TextBox7.Text
 	End Sub
 
-	Private Sub TextBox8_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+	Private Sub TextBox8_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TextBox8.TextChanged
 		MScr.Label5.Text = TextBox8.Text
 	End Sub
 
-	Private Sub TextBox9_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+	Private Sub TextBox9_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TextBox9.TextChanged
 		Categoria = TextBox9.Text
 		MScr.Label17.Text = Categoria
 	End Sub
 
-	Private Sub TextBox10_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+	Private Sub TextBox10_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TextBox10.TextChanged
 		MScr.Label21.Text = TextBox10.Text
 	End Sub
 
@@ -376,7 +376,7 @@ Partial Friend Class Match
 
 	End Sub
 
-	Private Sub Timer13_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs)
+	Private Sub Timer13_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer13.Tick
 		Dim a As Short
 		For a = 0 To 4
 			Blu3(a) = 0
@@ -384,7 +384,7 @@ Partial Friend Class Match
 		Me.Timer13.Enabled = False
 	End Sub
 
-	Private Sub Timer14_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs)
+	Private Sub Timer14_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer14.Tick
 		Dim a As Short
 		For a = 0 To 4
 			Red3(a) = 0
@@ -392,7 +392,7 @@ Partial Friend Class Match
 		Me.Timer14.Enabled = False
 	End Sub
 
-	Private Sub TimerServer_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs)
+	Private Sub TimerServer_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TimerServer1.Tick
 		If servitore.Pending Then
 			Array.Resize(cliente, cliente.Length + 1)
 			cliente(cliente.Length - 1) = servitore.AcceptTcpClient
@@ -403,7 +403,7 @@ Partial Friend Class Match
 		End If
 	End Sub
 
-	Private Sub TimerServer2_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs)
+	Private Sub TimerServer2_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TimerServer2.Tick
 		Dim i As Integer
 		For i = 0 To UBound(cliente)
 			If cliente(i).Available > 0 Then
@@ -436,7 +436,7 @@ Partial Friend Class Match
 
 	End Sub
 
-	Private Sub TimerUdG_OK_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs)
+	Private Sub TimerUdG_OK_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TimerUdG_OK.Tick
 		Dim i As Integer
 		If Not UdgOK(1) And Me.GroupBox1.BackColor <> Color.Orange Then Me.GroupBox1.BackColor = Color.Orange : MsgBox("Problema Udg.1") : Riconnette_UdG()
 		If Not UdgOK(2) And NumArb > 1 And Me.GroupBox2.BackColor <> Color.Orange Then Me.GroupBox2.BackColor = Color.Orange : MsgBox("Problema Udg.2") : Riconnette_UdG()
@@ -472,6 +472,40 @@ Partial Friend Class Match
 			Riconnette = True
 			Me.TimerServer1.Start()
 		End If
+	End Sub
+
+	Private Sub Command8_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Command8.Click
+		Conteggio = True
+		punto_blu()
+		Conteggio = False
+		Me.Label7.Text = Val(Me.Label7.Text) + 1
+	End Sub
+
+	Private Sub Command9_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Command9.Click
+		Conteggio = True
+		punto_rosso()
+		Conteggio = False
+		Me.Label26.Text = Val(Me.Label26.Text) + 1
+	End Sub
+
+	Private Sub Command13_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Command13.Click
+		MemoMatch()
+		Report.ShowDialog()
+	End Sub
+
+	Private Sub Command17_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Command17.Click
+		MScr.Show()
+	End Sub
+
+	Private Sub Match_KeyDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.KeyEventArgs) Handles MyBase.KeyDown
+		Select Case eventArgs.KeyCode
+			Case Keys.F2
+				Stop_time()
+			Case Keys.F3
+				Start_time()
+			Case Keys.F10
+				ModoTest = Not ModoTest
+		End Select
 	End Sub
 
 End Class

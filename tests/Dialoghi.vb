@@ -41,18 +41,27 @@ Friend Module Dialoghi
         Loop
         Return condizione()
     End Function
+
+    ''' <summary>
+    ''' A key pressed on the form, as KeyPreview hands it to the form's KeyDown.
+    ''' </summary>
+    Public Sub Tasto(f As Form, tasto As Keys)
+        GetType(Control).GetMethod("OnKeyDown", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(f, {New KeyEventArgs(tasto)})
+    End Sub
 End Module
 
 ''' <summary>
-''' A Match as Sub Main creates it: the settings of App.config read into VAR_GLOB, then a new Match
-''' shown, so that Match_Load runs and starts the TCP server. Dispose stops the server again.
+''' A Match as Sub Main creates it: the settings of App.config read into VAR_GLOB (then changed by
+''' prepara, where a test needs it), then a new Match shown, so that Match_Load runs and starts the
+''' TCP server. Dispose stops the server again.
 ''' </summary>
 Public MustInherit Class ConMatch
     Implements IDisposable
     Friend ReadOnly m As Match
 
-    Public Sub New()
+    Public Sub New(Optional prepara As Action = Nothing)
         LeggiImpostazioni()
+        If prepara IsNot Nothing Then prepara()
         cliente = New Net.Sockets.TcpClient() {}
         flusso = New Net.Sockets.NetworkStream() {}
         ServerIndex = 999
@@ -61,6 +70,20 @@ Public MustInherit Class ConMatch
         Messaggi.Clear()
         m = New Match
         m.Show()
+    End Sub
+
+    Friend ReadOnly Property MScr As MScr
+        Get
+            Return My.MyProject.Forms.MScr
+        End Get
+    End Property
+
+    ''' <summary>
+    ''' Start Round, enabled as it is once NumArb judges are in.
+    ''' </summary>
+    Protected Sub AvviaRound()
+        m.Command6.Enabled = True
+        m.Command6.PerformClick()
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose

@@ -9,7 +9,7 @@ Public Class ProveAvvio
         Assert.Equal("&Inizio Round", m.Command6.Text)
         Assert.False(m.Command6.Enabled)
         Assert.Contains("Effettuare i collegamento di tutti i dispositivi degli UdG", Messaggi)
-        Assert.True(My.MyProject.Forms.MScr.Visible)
+        Assert.True(MScr.Visible)
         Using c As New TcpClient
             c.Connect(localAddr, 8888)
             Assert.True(Attendi(Function() servitore.Pending))
