@@ -486,7 +486,7 @@ Partial Class Match
 
             ' The handled character is removed before the checks. The loop ends only when the
             ' buffer is empty, so every character, known or not, must be removed here.
-            VAR_GLOB.DatiLetti = VAR_GLOB.DatiLetti.Remove(0, 1)
+            VAR_GLOB.DatiLetti = Mid(VAR_GLOB.DatiLetti, 2)
 
             '-----verifica2 e cancellazione colpi da blok
             conta = 0
