@@ -1335,6 +1335,7 @@ Partial Friend Class Match
 		MScr.Label15.Text = "0"
 		MScr.Label16.Text = "0"
 		MScr.Label25.Text = "0"
+		MScr.Label28.Text = "0"
 		MScr.Label21.Visible = False
 		MScr.Label31.Visible = False
 		MScr.Label32.Visible = False

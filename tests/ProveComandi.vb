@@ -251,6 +251,7 @@ Public Class ProveComandi
         GoldenPoint = True
         m.NumericUpDown1.Value = 4
         m.TextBox7.Text = "Mario"
+        PTRCBlu = 4
         m.BT_newMatch.Enabled = True
         m.BT_newMatch.PerformClick()
         Assert.Equal(2, Nincontro)
@@ -258,6 +259,7 @@ Public Class ProveComandi
         Assert.False(GoldenPoint)
         Assert.Equal(0, Punti_blu)
         Assert.Equal("0", m.Label2.Text)
+        Assert.Equal("0", MScr.Label28.Text)
         Assert.Equal("Atleta Blu", m.TextBox7.Text)
     End Sub
 
