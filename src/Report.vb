@@ -131,6 +131,8 @@ L0:
 
         ' Stampa la pagina
         e.Graphics.DrawString(Mid(Me.txtDocument.Text, nNextpointer + 1), font, Brushes.Black, rectPrintingArea, sformat)
+        font.Dispose()
+        sformat.Dispose()
 
         ' Controlla se c'è un'altra pagina
         nNextpointer += NumChars
