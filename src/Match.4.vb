@@ -56,7 +56,7 @@ Partial Class Match
                 ' for red. B/J/R/b and E/M/U/e are the two-point presses, and C/K/S/c and F/N/V/f
                 ' are the three-point presses. The index into each array is the judge number minus
                 ' one.
-                Case "A"
+                Case COD_A1B1
                     ' AB, AR, AB2p, AR2p, AB3p and AR3p only count presses for display.
                     ' Blu1/Red1/Blu2/Red2/Blu3/Red3 hold the pending presses that the agreement
                     ' checks consume.
@@ -81,7 +81,7 @@ Partial Class Match
                     ' case.
                     Timer5.Enabled = True '*3
 
-                Case "I"
+                Case COD_A2B1
                     VAR_GLOB.AB(1) = VAR_GLOB.AB(1) + 1
                     Me.Label32.Text = VAR_GLOB.AB(1)
                     Me.Label32.ForeColor = Color.Yellow
@@ -97,7 +97,7 @@ Partial Class Match
                     VAR_GLOB.Blu1(1) = VAR_GLOB.Blu1(1) + 1
                     Timer5.Enabled = True '*3
 
-                Case "Q"
+                Case COD_A3B1
                     VAR_GLOB.AB(2) = VAR_GLOB.AB(2) + 1
                     Me.Label34.Text = VAR_GLOB.AB(2)
                     Me.Label34.ForeColor = Color.Yellow
@@ -113,7 +113,7 @@ Partial Class Match
                     VAR_GLOB.Blu1(2) = VAR_GLOB.Blu1(2) + 1
                     Timer5.Enabled = True '*3
 
-                Case "a"
+                Case COD_A4B1
                     VAR_GLOB.AB(3) = VAR_GLOB.AB(3) + 1
                     Me.Label35.Text = VAR_GLOB.AB(3)
                     Me.Label35.ForeColor = Color.Yellow
@@ -129,7 +129,7 @@ Partial Class Match
                     VAR_GLOB.Blu1(3) = VAR_GLOB.Blu1(3) + 1
                     Timer5.Enabled = True '*3
 
-                Case "D"
+                Case COD_A1R1
                     VAR_GLOB.AR(0) = VAR_GLOB.AR(0) + 1
                     Me.Label36.Text = VAR_GLOB.AR(0)
                     Me.Label36.ForeColor = Color.Yellow
@@ -146,7 +146,7 @@ Partial Class Match
                     Timer7.Enabled = True
 
 
-                Case "L"
+                Case COD_A2R1
                     VAR_GLOB.AR(1) = VAR_GLOB.AR(1) + 1
                     Me.Label37.Text = VAR_GLOB.AR(1)
                     Me.Label37.ForeColor = Color.Yellow
@@ -162,7 +162,7 @@ Partial Class Match
                     VAR_GLOB.Red1(1) = VAR_GLOB.Red1(1) + 1
                     Timer7.Enabled = True
 
-                Case "T"
+                Case COD_A3R1
                     VAR_GLOB.AR(2) = VAR_GLOB.AR(2) + 1
                     Me.Label38.Text = VAR_GLOB.AR(2)
                     Me.Label38.ForeColor = Color.Yellow
@@ -178,7 +178,7 @@ Partial Class Match
                     VAR_GLOB.Red1(2) = VAR_GLOB.Red1(2) + 1
                     Timer7.Enabled = True
 
-                Case "d"
+                Case COD_A4R1
                     VAR_GLOB.AR(3) = VAR_GLOB.AR(3) + 1
                     Me.Label39.Text = VAR_GLOB.AR(3)
                     Me.Label39.ForeColor = Color.Yellow
@@ -194,7 +194,7 @@ Partial Class Match
                     VAR_GLOB.Red1(3) = VAR_GLOB.Red1(3) + 1
                     Timer7.Enabled = True
 
-                Case "B"
+                Case COD_A1B2
                     VAR_GLOB.AB2p(0) = VAR_GLOB.AB2p(0) + 1
                     Me.Label40.Text = VAR_GLOB.AB2p(0)
                     Me.Label40.ForeColor = Color.Yellow
@@ -210,7 +210,7 @@ Partial Class Match
                     VAR_GLOB.Blu2(0) = VAR_GLOB.Blu2(0) + 1
                     Timer8.Enabled = True
 
-                Case "J"
+                Case COD_A2B2
                     VAR_GLOB.AB2p(1) = VAR_GLOB.AB2p(1) + 1
                     Me.Label41.Text = VAR_GLOB.AB2p(1)
                     Me.Label41.ForeColor = Color.Yellow
@@ -226,7 +226,7 @@ Partial Class Match
                     VAR_GLOB.Blu2(1) = VAR_GLOB.Blu2(1) + 1
                     Timer8.Enabled = True
 
-                Case "R"
+                Case COD_A3B2
                     VAR_GLOB.AB2p(2) = VAR_GLOB.AB2p(2) + 1
                     Me.Label42.Text = VAR_GLOB.AB2p(2)
                     Me.Label42.ForeColor = Color.Yellow
@@ -243,7 +243,7 @@ Partial Class Match
 
                     Timer8.Enabled = True
 
-                Case "b"
+                Case COD_A4B2
                     VAR_GLOB.AB2p(3) = VAR_GLOB.AB2p(3) + 1
                     Me.Label43.Text = VAR_GLOB.AB2p(3)
                     Me.Label43.ForeColor = Color.Yellow
@@ -260,7 +260,7 @@ Partial Class Match
 
                     Timer8.Enabled = True
 
-                Case "E"
+                Case COD_A1R2
                     VAR_GLOB.AR2p(0) = VAR_GLOB.AR2p(0) + 1
                     Me.Label44.Text = VAR_GLOB.AR2p(0)
                     Me.Label44.ForeColor = Color.Yellow
@@ -276,7 +276,7 @@ Partial Class Match
                     VAR_GLOB.Red2(0) = VAR_GLOB.Red2(0) + 1
                     Timer9.Enabled = True
 
-                Case "M"
+                Case COD_A2R2
                     VAR_GLOB.AR2p(1) = VAR_GLOB.AR2p(1) + 1
                     Me.Label45.Text = VAR_GLOB.AR2p(1)
                     Me.Label45.ForeColor = Color.Yellow
@@ -292,7 +292,7 @@ Partial Class Match
                     VAR_GLOB.Red2(1) = VAR_GLOB.Red2(1) + 1
                     Timer9.Enabled = True
 
-                Case "U"
+                Case COD_A3R2
                     VAR_GLOB.AR2p(2) = VAR_GLOB.AR2p(2) + 1
                     Me.Label46.Text = VAR_GLOB.AR2p(2)
                     Me.Label46.ForeColor = Color.Yellow
@@ -308,7 +308,7 @@ Partial Class Match
                     VAR_GLOB.Red2(2) = VAR_GLOB.Red2(2) + 1
                     Timer9.Enabled = True
 
-                Case "e"
+                Case COD_A4R2
                     VAR_GLOB.AR2p(3) = VAR_GLOB.AR2p(3) + 1
                     Me.Label47.Text = VAR_GLOB.AR2p(3)
                     Me.Label47.ForeColor = Color.Yellow
@@ -324,7 +324,7 @@ Partial Class Match
                     VAR_GLOB.Red2(3) = VAR_GLOB.Red2(3) + 1
                     Timer9.Enabled = True
 
-                Case "C"
+                Case COD_A1B3
                     VAR_GLOB.AB3p(0) = VAR_GLOB.AB3p(0) + 1
                     Me.Label_A1B3.Text = VAR_GLOB.AB3p(0)
                     Me.Label_A1B3.ForeColor = Color.Yellow
@@ -341,7 +341,7 @@ Partial Class Match
                     VAR_GLOB.Blu3(0) = VAR_GLOB.Blu3(0) + 1
                     Timer13.Enabled = True
 
-                Case "K"
+                Case COD_A2B3
                     VAR_GLOB.AB3p(1) = VAR_GLOB.AB3p(1) + 1
                     Me.Label_A2B3.Text = VAR_GLOB.AB3p(1)
                     Me.Label_A2B3.ForeColor = Color.Yellow
@@ -357,7 +357,7 @@ Partial Class Match
                     VAR_GLOB.Blu3(1) = VAR_GLOB.Blu3(1) + 1
                     Timer13.Enabled = True
 
-                Case "S"
+                Case COD_A3B3
                     VAR_GLOB.AB3p(2) = VAR_GLOB.AB3p(2) + 1
                     Me.Label_A3B3.Text = VAR_GLOB.AB3p(2)
                     Me.Label_A3B3.ForeColor = Color.Yellow
@@ -373,7 +373,7 @@ Partial Class Match
                     VAR_GLOB.Blu3(2) = VAR_GLOB.Blu3(2) + 1
                     Timer13.Enabled = True
 
-                Case "c"
+                Case COD_A4B3
                     VAR_GLOB.AB3p(3) = VAR_GLOB.AB3p(3) + 1
                     Me.Label_A4B3.Text = VAR_GLOB.AB3p(3)
                     Me.Label_A4B3.ForeColor = Color.Yellow
@@ -389,7 +389,7 @@ Partial Class Match
                     VAR_GLOB.Blu3(3) = VAR_GLOB.Blu3(3) + 1
                     Timer13.Enabled = True
 
-                Case "F"
+                Case COD_A1R3
                     VAR_GLOB.AR3p(0) = VAR_GLOB.AR3p(0) + 1
                     Me.Label_A1R3.Text = VAR_GLOB.AR3p(0)
                     Me.Label_A1R3.ForeColor = Color.Yellow
@@ -405,7 +405,7 @@ Partial Class Match
                     VAR_GLOB.Red3(0) = VAR_GLOB.Red3(0) + 1
                     Timer14.Enabled = True
 
-                Case "N"
+                Case COD_A2R3
                     VAR_GLOB.AR3p(1) = VAR_GLOB.AR3p(1) + 1
                     Me.Label_A2R3.Text = VAR_GLOB.AR3p(1)
                     Me.Label_A2R3.ForeColor = Color.Yellow
@@ -421,7 +421,7 @@ Partial Class Match
                     VAR_GLOB.Red3(1) = VAR_GLOB.Red3(1) + 1
                     Timer14.Enabled = True
 
-                Case "V"
+                Case COD_A3R3
                     VAR_GLOB.AR3p(2) = VAR_GLOB.AR3p(2) + 1
                     Me.Label_A3R3.Text = VAR_GLOB.AR3p(2)
                     Me.Label_A3R3.ForeColor = Color.Yellow
@@ -437,7 +437,7 @@ Partial Class Match
                     VAR_GLOB.Red3(2) = VAR_GLOB.Red3(2) + 1
                     Timer14.Enabled = True
 
-                Case "f"
+                Case COD_A4R3
                     VAR_GLOB.AR3p(3) = VAR_GLOB.AR3p(3) + 1
                     Me.Label_A4R3.Text = VAR_GLOB.AR3p(3)
                     Me.Label_A4R3.ForeColor = Color.Yellow
@@ -455,27 +455,27 @@ Partial Class Match
 
                 ' UdgOK is indexed 1 to 4 by judge number, unlike the press tallies, which use 0
                 ' to 3.
-                Case "x" 'UDG1
+                Case COD_A1_OK 'UDG1
                     VAR_GLOB.UdgOK(1) = True
 
-                Case "y" 'UDG2
+                Case COD_A2_OK 'UDG2
                     VAR_GLOB.UdgOK(2) = True
 
-                Case "w" 'UDG3
+                Case COD_A3_OK 'UDG3
                     VAR_GLOB.UdgOK(3) = True
 
-                Case "z" 'UDG4
+                Case COD_A4_OK 'UDG4
                     VAR_GLOB.UdgOK(4) = True
 
                 ' Clock commands come through the same character stream as button presses, so they
                 ' are handled in arrival order with them.
-                Case "<" 'verifica time
+                Case ChStopTime 'verifica time
                     Call Stop_time()
 
-                Case ">"
+                Case ChStartTime
                     Call Start_time()
 
-                Case "?"
+                Case CarNotRic
                     Call TempoEvento("***" & "???" & "***")
 
                 ' pos is never assigned and stays 0, so this logs the character being handled now.
@@ -607,11 +607,11 @@ Partial Class Match
         ' thread, so no tick can run between these lines and undo the reset.
         Timer10.Enabled = False
         '---stoppa lampeggio UDG 1-2--
-        Me.Label2.ForeColor = System.Drawing.ColorTranslator.FromOle(65535)
-        ' OLE colour 65535 is &H00FFFF in BGR order, which is red 255, green 255, blue 0: yellow.
-        Me.Label33.ForeColor = System.Drawing.ColorTranslator.FromOle(65535)
-        MScr.Label1.ForeColor = System.Drawing.ColorTranslator.FromOle(65535)
-        MScr.Label2.ForeColor = System.Drawing.ColorTranslator.FromOle(65535)
+        Me.Label2.ForeColor = System.Drawing.ColorTranslator.FromOle(OriginalColor)
+        ' OriginalColor is OLE colour &H00FFFF in BGR order, which is red 255, green 255, blue 0: yellow.
+        Me.Label33.ForeColor = System.Drawing.ColorTranslator.FromOle(OriginalColor)
+        MScr.Label1.ForeColor = System.Drawing.ColorTranslator.FromOle(OriginalColor)
+        MScr.Label2.ForeColor = System.Drawing.ColorTranslator.FromOle(OriginalColor)
 
     End Sub
 

@@ -150,7 +150,7 @@ Partial Friend Class Match
 		azzera()
 		Me.Command6.Enabled = False
 		Me.BT_newMatch.Enabled = False
-		servitore = New System.Net.Sockets.TcpListener(localAddr, 8888)
+		servitore = New System.Net.Sockets.TcpListener(localAddr, Porta)
 		servitore.Start()
 		Me.TextBox6.Text = Me.TextBox6.Text & "Server avviato!" & vbCr & vbLf
 		If Enable_socket_dati_esterni Then
@@ -216,16 +216,16 @@ Partial Friend Class Match
 	End Sub
 
 	Private Sub Timer10_Tick(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Timer10.Tick
-		If (ColorTranslator.ToOle(MScr.Label1.ForeColor) = 16777215) Then
-			MScr.Label1.ForeColor = ColorTranslator.FromOle(65535)
-			MScr.Label2.ForeColor = ColorTranslator.FromOle(65535)
-			Me.Label2.ForeColor = ColorTranslator.FromOle(65535)
-			Me.Label33.ForeColor = ColorTranslator.FromOle(65535)
+		If (ColorTranslator.ToOle(MScr.Label1.ForeColor) = AlternateColor) Then
+			MScr.Label1.ForeColor = ColorTranslator.FromOle(OriginalColor)
+			MScr.Label2.ForeColor = ColorTranslator.FromOle(OriginalColor)
+			Me.Label2.ForeColor = ColorTranslator.FromOle(OriginalColor)
+			Me.Label33.ForeColor = ColorTranslator.FromOle(OriginalColor)
 		Else
-			MScr.Label1.ForeColor = ColorTranslator.FromOle(16777215)
-			MScr.Label2.ForeColor = ColorTranslator.FromOle(16777215)
-			Me.Label2.ForeColor = ColorTranslator.FromOle(16777215)
-			Me.Label33.ForeColor = ColorTranslator.FromOle(16777215)
+			MScr.Label1.ForeColor = ColorTranslator.FromOle(AlternateColor)
+			MScr.Label2.ForeColor = ColorTranslator.FromOle(AlternateColor)
+			Me.Label2.ForeColor = ColorTranslator.FromOle(AlternateColor)
+			Me.Label33.ForeColor = ColorTranslator.FromOle(AlternateColor)
 		End If
 	End Sub
 
@@ -411,15 +411,15 @@ Partial Friend Class Match
 				flusso(i).Read(dime2, 0, dime2.Length)
 				Dim elabora As String = System.Text.Encoding.UTF8.GetString(dime2)
 				Select Case Mid(elabora, 1, 3)
-					Case "x"
+					Case COD_A1_OK
 						If Me.GroupBox1.BackColor <> Color.LightGreen Then Me.GroupBox1.BackColor = Color.LightGreen : MsgBox("Arbitro 1 OK")
-					Case "y"
+					Case COD_A2_OK
 						If Me.GroupBox2.BackColor <> Color.LightGreen Then Me.GroupBox2.BackColor = Color.LightGreen : MsgBox("Arbitro 2 OK")
-					Case "w"
+					Case COD_A3_OK
 						If Me.GroupBox3.BackColor <> Color.LightGreen Then Me.GroupBox3.BackColor = Color.LightGreen : MsgBox("Arbitro 3 OK")
-					Case "z"
+					Case COD_A4_OK
 						If Me.GroupBox4.BackColor <> Color.LightGreen Then Me.GroupBox4.BackColor = Color.LightGreen : MsgBox("Arbitro 4 OK")
-					Case "P"
+					Case COD_SERVER_DE
 						ServerIndex = i
 						MsgBox("Server Esterno gestione Dati OK")
 					Case Else

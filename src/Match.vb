@@ -1316,15 +1316,15 @@ Partial Friend Class Match
 		Timer2.Enabled = False
 		Timer10.Enabled = False
 		Command6.Enabled = True
-		' FromOle reads &HFFFF as red 255, green 255, blue 0, which gives yellow.
-		Label2.ForeColor = System.Drawing.ColorTranslator.FromOle(&HFFFF)
-		Label33.ForeColor = System.Drawing.ColorTranslator.FromOle(&HFFFF)
+		' FromOle reads OriginalColor, &HFFFF, as red 255, green 255, blue 0, which gives yellow.
+		Label2.ForeColor = System.Drawing.ColorTranslator.FromOle(OriginalColor)
+		Label33.ForeColor = System.Drawing.ColorTranslator.FromOle(OriginalColor)
 		
 		VAR_GLOB.OldBlu = 0
 		VAR_GLOB.OldRed = 0
 		
-		MScr.Label1.ForeColor = System.Drawing.ColorTranslator.FromOle(&HFFFF)
-		MScr.Label2.ForeColor = System.Drawing.ColorTranslator.FromOle(&HFFFF)
+		MScr.Label1.ForeColor = System.Drawing.ColorTranslator.FromOle(OriginalColor)
+		MScr.Label2.ForeColor = System.Drawing.ColorTranslator.FromOle(OriginalColor)
 		MScr.Label6.Text = "0"
 		MScr.Label7.Text = "0"
 		MScr.Label8.Text = "0"
