@@ -48,9 +48,7 @@ Partial Friend Class Match
             Case 0
                 Mess1 = "Confermi fine match ?"
                 Mess2 = "Vittoria per punti ?"
-                ' 36 is Yes/No buttons (4) plus the question icon (32). MsgBox returns 6 when Yes
-                ' is pressed.
-                ICON_MSG = 36
+                ICON_MSG = vbYesNo + vbQuestion
                 risp = "Fine match"
                 Mess3 = "Vince BLU: "
                 Mess4 = "Vince ROSSO: "
@@ -62,7 +60,7 @@ Partial Friend Class Match
             Case 1
                 Mess1 = "Do you Confirm END match ?"
                 Mess2 = "Win due to points ?"
-                ICON_MSG = 36
+                ICON_MSG = vbYesNo + vbQuestion
                 risp = "End match"
                 Mess3 = "Win BLU: "
                 Mess4 = "Win RED: "
@@ -76,7 +74,7 @@ Partial Friend Class Match
         TextBox10.Focus()
         strappo = MsgBox(Mess1, ICON_MSG, risp)
         ' If the first prompt is declined, the flags, buttons and timers stay as they were.
-        If strappo = 6 Then
+        If strappo = vbYes Then
 
             VAR_GLOB.flag = False
             Command6.Enabled = False
@@ -95,7 +93,7 @@ Partial Friend Class Match
             strappo = MsgBox(Mess2, ICON_MSG, risp)
             ' A Yes here means the computed scores decide the winner. A No means the operator
             ' types the winner's name instead.
-            If strappo = 6 Then
+            If strappo = vbYes Then
                 If pt_ROSS > pt_BLU Then
                     TextBox10.Text = Mess4 & TextBox8.Text '"Vince Rosso"
                 End If
@@ -115,7 +113,7 @@ Partial Friend Class Match
 
                     If VAR_GLOB.SempreGP Then
                         strappo = MsgBox(mess7, ICON_MSG, risp)
-                        If strappo = 6 Then
+                        If strappo = vbYes Then
                             MsgBox(Mess6)
                             ' The golden point flag is set before MemoMatch and azzera run. While
                             ' it stays set, the next point for either side ends the match.

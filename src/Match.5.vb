@@ -457,11 +457,11 @@ Partial Friend Class Match
 		Select Case Lingua
 			Case 0
 				al_messaggio = "Vuoi Riconettere un arbitro ?"
-				stile = 4 + 256 + 32
+				stile = vbYesNo + vbDefaultButton2 + vbQuestion
 				str_tit = "Connette arbitri"
 			Case 1
 				al_messaggio = "Do you re-connect corner judge ?"
-				stile = 4 + 256 + 32
+				stile = vbYesNo + vbDefaultButton2 + vbQuestion
 				str_tit = "Connection"
 		End Select
 

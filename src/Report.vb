@@ -7,17 +7,15 @@ Friend Class Report
         End If
 	End Sub
 	Private Sub Command4_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
-		Dim Errore As Object
 		' Any error raised while starting the editor, including a missing executable, jumps to L0
 		' and shows the message.
 		On Error GoTo L0
 		Dim comando As String
 		comando = "c:\windows\notepad.exe " & VAR_GLOB.Nome_file
-		Dim Nothing_Renamed As Double
-		Nothing_Renamed = Shell(comando, AppWinStyle.NormalFocus)
+		Shell(comando, AppWinStyle.NormalFocus)
 		Exit Sub
 L0: 
-		Errore = MsgBox("Non presente NOTEPAD sul PC")
+		MsgBox("Non presente NOTEPAD sul PC")
 	End Sub
     Private Sub Command5_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
         Dim mess, titolo, risp As String
@@ -36,10 +34,10 @@ L0:
             Case 3
             Case 4
         End Select
-        tipo_bottone = 292
+        tipo_bottone = vbYesNo + vbDefaultButton2 + vbQuestion
         titolo = "Azzera Storico"
         ' The message text is empty when Lingua is not 0 or 1.
-        risp = CType(MsgBox(mess, CType(tipo_bottone, MsgBoxStyle), titolo), String)
+        risp = MsgBox(mess, tipo_bottone, titolo)
         If risp = vbYes Then
 
 
@@ -69,9 +67,9 @@ L0:
             Case 3
             Case 4
         End Select
-        tipo_bottone = 292
+        tipo_bottone = vbYesNo + vbDefaultButton2 + vbQuestion
         titolo = "Azzera Storico"
-        risp = CType(MsgBox(mess, CType(tipo_bottone, MsgBoxStyle), titolo), String)
+        risp = MsgBox(mess, tipo_bottone, titolo)
         If risp = vbYes Then
 
 
