@@ -26,7 +26,6 @@ Partial Class Match
 
 #Region "Meth Gest"
     Public Sub GestisceRX()
-        Dim pos As Short
         Dim i As Short
         Dim conta As Short
         Dim testo As String = ""
@@ -478,10 +477,9 @@ Partial Class Match
                 Case CarNotRic
                     Call TempoEvento("***" & "???" & "***")
 
-                ' pos is never assigned and stays 0, so this logs the character being handled now.
                 Case Else
                     Me.Label3.Text = messKey
-                    Call TempoEvento("***" & VAR_GLOB.DatiLetti(pos) & "***")
+                    Call TempoEvento("***" & VAR_GLOB.DatiLetti(0) & "***")
             End Select
 
             ' The handled character is removed before the checks. The loop ends only when the

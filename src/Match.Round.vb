@@ -439,7 +439,7 @@ Partial Friend Class Match
             End If
             CalcolaBluRosso()
             Label27.Text = VAR_GLOB.PTRCBlu
-            NumericUpDown1.Value = CStr(VAR_GLOB.Punti_blu)
+            NumericUpDown1.Value = VAR_GLOB.Punti_blu
             MScr.Label6.Text = VAR_GLOB.Punti_blu
             MScr.Label28.Text = VAR_GLOB.PTRCBlu
             ' Under a golden point, any point ends the game. Fine_round runs first so the clock
@@ -493,7 +493,7 @@ Partial Friend Class Match
             End If
             CalcolaBluRosso()
             Label28.Text = VAR_GLOB.PTRCRed
-            NumericUpDown4.Value = CStr(VAR_GLOB.Punti_rosso)
+            NumericUpDown4.Value = VAR_GLOB.Punti_rosso
             MScr.Label9.Text = VAR_GLOB.Punti_rosso
             MScr.Label25.Text = VAR_GLOB.PTRCRed
 

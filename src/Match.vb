@@ -1061,7 +1061,7 @@ Partial Friend Class Match
 		VAR_GLOB.Amm_blu = VAR_GLOB.Amm_blu + PiuMeno
 		' The new count must lie inside the control's Minimum and Maximum, or the assignment
 		' throws after Amm_blu has already changed.
-		NumericUpDown3.Value = CDec(VAR_GLOB.Amm_blu)
+		NumericUpDown3.Value = VAR_GLOB.Amm_blu
 		CalcolaBluRosso()
 		MScr.Label7.Text = CStr(VAR_GLOB.Amm_blu)
 		MScr.Label30.Visible = True
@@ -1095,7 +1095,7 @@ Partial Friend Class Match
 		VAR_GLOB.Amm_rosso = VAR_GLOB.Amm_rosso + PiuMeno
 		' The new count must lie inside the control's Minimum and Maximum, or the assignment
 		' throws after Amm_rosso has already changed.
-		NumericUpDown6.Value = CDec(VAR_GLOB.Amm_rosso)
+		NumericUpDown6.Value = VAR_GLOB.Amm_rosso
 		Call CalcolaBluRosso()
 		MScr.Label10.Text = CStr(VAR_GLOB.Amm_rosso)
 		MScr.Label29.Visible = True
@@ -1349,7 +1349,7 @@ Partial Friend Class Match
 		' reset puts them back to defaults.
 		If VAR_GLOB.GoldenPoint = False Then
 			VAR_GLOB.round = 0
-			NumericUpDown8.Value = CDec(VAR_GLOB.round)
+			NumericUpDown8.Value = VAR_GLOB.round
 			' Only Italian (0) and English (1) write default names. Other Lingua values leave
 			' TextBox7, TextBox8 and TextBox11 as they were.
 			Select Case VAR_GLOB.Lingua
