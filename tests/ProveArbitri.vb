@@ -11,7 +11,7 @@ Public Class ProveArbitri
     ''' </summary>
     Private Function Collega(identita As String) As TcpClient
         Dim c As New TcpClient
-        c.Connect(localAddr, 8888)
+        c.Connect(localAddr, Porta)
         Dim n = cliente.Length
         Attendi(Function() cliente.Length > n)
         Invia(c, identita)

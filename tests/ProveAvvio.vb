@@ -11,7 +11,7 @@ Public Class ProveAvvio
         Assert.Contains("Effettuare i collegamento di tutti i dispositivi degli UdG", Messaggi)
         Assert.True(MScr.Visible)
         Using c As New TcpClient
-            c.Connect(localAddr, 8888)
+            c.Connect(localAddr, Porta)
             Assert.True(Attendi(Function() servitore.Pending))
         End Using
     End Sub
